@@ -149,6 +149,134 @@ Partial Public Class Form1
         Return True
     End Function
 
+    Private Sub AddNewPolygon(ByVal pt As Drawing.PointF)
+        'Adds a tile of shape "Shape" in colour "Colour". With no tile yet, or with CTRL held, the
+        'tile is laid round pt at its own size. Otherwise edge oldM of the shape, or the next one
+        'that fits, is laid from p1 to p2 on the edge nearest pt and scaled to its length, so the
+        'tile lies on pt's side. Each call moves oldM on, so calling again turns the tile.
+        Dim S As Polyshape = Polyshap(Shape)
+        Dim n As Integer = S.NumberOfNodes
+        Dim p1, p2, m, k, j, neighbour As Integer
+        Dim dist, angle As Double
+        Dim scale As Double = 1
+        Dim v(n - 1) As Drawing.PointF
+        Dim offset As Drawing.PointF = pt
+        Dim free As Boolean = PolygonList.Count = 0 OrElse Control.ModifierKeys = Keys.Control
+        If Not free Then
+            ListOfPoints.nearest(pt, p1, p2, dist, angle)
+            neighbour = FindEdge(p1, p2)
+        End If
+        ' Each edge is tried once, so a tile that fits nowhere is not added
+        For k = 0 To n - 1
+            m = (oldM + k) Mod n
+            If free Or S.Paritymode = 0 Or neighbour = 99 Then Exit For
+            If neighbour + S.ListOfVectors((m + 1) Mod n).ID.Parity = 0 Then Exit For
+        Next
+        If k = n Then Exit Sub
+        oldM = m + 1
+        If Not free Then
+            scale = dist / S.ListOfVectors(m).Magnitude
+            offset = ListOfPoints.GetPoint(p1)
+        End If
+        ' Lay the edges from vertex m, turned so that edge m runs along angle
+        angle -= S.ListOfVectors(m).Direction
+        For k = m To m + n - 2
+            j = k Mod n
+            v((j + 1) Mod n).X = v(j).X + scale * S.ListOfVectors(j).Magnitude * Math.Cos(S.ListOfVectors(j).Direction + angle)
+            v((j + 1) Mod n).Y = v(j).Y + scale * S.ListOfVectors(j).Magnitude * Math.Sin(S.ListOfVectors(j).Direction + angle)
+            ' A free tile is centred on pt
+            If free Then offset -= New Drawing.SizeF(v((j + 1) Mod n).X / n, v((j + 1) Mod n).Y / n)
+        Next
+        Dim Poly As New Polygon
+        Poly.TYPE = S.Type : Poly.PARITYMODE = S.Paritymode : Poly.NPOINTS = n : Poly.APEX = 0
+        Poly.FILLCOLOUR = Colour
+        ReDim Poly.POINTS(n - 1)
+        For k = 0 To n - 1
+            Poly.POINTS(k) = S.ListOfVectors(k).ID
+            Poly.POINTS(k).Point = ListOfPoints.add(v(k) + New Drawing.SizeF(offset), "Search")
+        Next
+        NormaliseList(Poly)
+        If identify(Poly) Then Exit Sub
+        PolygonList.Add(Poly)
+        resetflags()
+        modify(True)
+        RedrawBitmap()
+    End Sub
+
+    Private Function ModelPoint(ByVal pos As Point) As Drawing.PointF
+        'The inverse of RedrawBitmap's transform: the model point under the mouse
+        Return New Drawing.PointF((pos.X - Origin.X) / ScaleFactor, (pos.Y - Origin.Y) / ScaleFactor)
+    End Function
+
+    Private Sub PictureBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDown
+        'Enters a tile (LEFT) or recolours one (RIGHT); with the selection brush, starts a drag
+        Dim p As Polygon = Nothing
+        Drag1 = e.Location
+        Drag2 = e.Location
+        If Shape = 0 Then
+            DragRectangle = (Control.ModifierKeys And Keys.Shift) = Keys.Shift
+        ElseIf e.Button = MouseButtons.Left Then
+            MousePos = ModelPoint(e.Location)
+            oldM = 0
+            AddNewPolygon(MousePos)
+        ElseIf e.Button = MouseButtons.Right AndAlso findPolygon(ModelPoint(e.Location), p) Then
+            p.FILLCOLOUR = Colour
+            modify(True)
+            RedrawBitmap()
+        End If
+    End Sub
+
+    Private Sub PictureBox1_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDoubleClick
+        'RIGHT-double-click deletes the tile
+        Dim p As Polygon = Nothing
+        If Shape > 0 AndAlso e.Button = MouseButtons.Right AndAlso findPolygon(ModelPoint(e.Location), p) Then
+            PolygonList.Remove(p)
+            resetflags()
+            modify(True)
+            RedrawBitmap()
+        End If
+    End Sub
+
+    Private Sub PictureBox1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseMove
+        'With the selection brush: SHIFT-drag draws the selection rectangle, LEFT-drag moves the
+        'drawing and RIGHT-drag moves the selected points
+        If Shape <> 0 Or e.Button = MouseButtons.None Then Exit Sub
+        Drag2 = e.Location
+        If DragRectangle Then
+            RedrawBitmap()
+            myBitmapGraphics.ResetTransform()
+            myBitmapGraphics.DrawRectangle(Pens.Black, Math.Min(Drag1.X, Drag2.X), Math.Min(Drag1.Y, Drag2.Y), Math.Abs(Drag2.X - Drag1.X), Math.Abs(Drag2.Y - Drag1.Y))
+            Exit Sub
+        ElseIf e.Button = MouseButtons.Left Then
+            Origin.Offset(Drag2.X - Drag1.X, Drag2.Y - Drag1.Y)
+        ElseIf e.Button = MouseButtons.Right And PointsSelected Then
+            For i = 0 To ListOfPoints.maxpoint - 1
+                If ListOfPoints.pointsselectedflag(i) Then
+                    ListOfPoints.pointslist(i).X += (Drag2.X - Drag1.X) / ScaleFactor
+                    ListOfPoints.pointslist(i).Y += (Drag2.Y - Drag1.Y) / ScaleFactor
+                End If
+            Next
+            modify(True)
+        End If
+        Drag1 = Drag2
+        RedrawBitmap()
+    End Sub
+
+    Private Sub PictureBox1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseUp
+        'Ends a SHIFT-drag by selecting the points inside the rectangle
+        If Not DragRectangle Then Exit Sub
+        DragRectangle = False
+        Dim c1 As Drawing.PointF = ModelPoint(Drag1)
+        Dim c2 As Drawing.PointF = ModelPoint(e.Location)
+        Dim r As Drawing.RectangleF = Drawing.RectangleF.FromLTRB(Math.Min(c1.X, c2.X), Math.Min(c1.Y, c2.Y), Math.Max(c1.X, c2.X), Math.Max(c1.Y, c2.Y))
+        PointsSelected = False
+        For i = 0 To ListOfPoints.maxpoint - 1
+            ListOfPoints.pointsselectedflag(i) = ListOfPoints.pointslistflag(i) And r.Contains(ListOfPoints.GetPoint(i))
+            If ListOfPoints.pointsselectedflag(i) Then PointsSelected = True
+        Next
+        RedrawBitmap()
+    End Sub
+
     Private Sub ColourArrow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Arrow52.Click, Arrow51.Click, Arrow50.Click, Arrow9.Click, Arrow7.Click, Arrow8.Click, Arrow3.Click, Arrow4.Click, Arrow5.Click, Arrow6.Click, Arrow17.Click, Arrow18.Click, Arrow16.Click, Arrow15.Click, Arrow14.Click, Arrow13.Click, Arrow11.Click, Arrow12.Click, Arrow10.Click, Arrow2.Click, Arrow1.Click
         'Changes the fill-colour or line-colour of shape "Shape" and updates the colour boxes 
         Dim tagNumber As String
@@ -210,7 +338,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button18.Click, Button17.Click, Button16.Click, Button15.Click, Button14.Click, Button13.Click, Button12.Click, Button11.Click, Button10.Click, Button9.Click, Button8.Click, Button6.Click, Button5.Click, Button4.Click, Button3.Click, Button2.Click, Button1.Click, Button0.Click
+    Private Sub Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button52.Click, Button51.Click, Button50.Click, Button18.Click, Button17.Click, Button16.Click, Button15.Click, Button14.Click, Button13.Click, Button12.Click, Button11.Click, Button10.Click, Button9.Click, Button8.Click, Button6.Click, Button5.Click, Button4.Click, Button3.Click, Button2.Click, Button1.Click, Button0.Click
         'Sets shape radio button, or toggles the check box, according to which button is clicked
         Dim s As String
         s = Mid(sender.tag, 2)
@@ -301,8 +429,8 @@ Partial Public Class Form1
                         numberoflines = Val(StripField(record))
                         For j = 1 To numberoflines
                             RichTextBox1.Text = RichTextBox1.Text & reader.ReadLine()
-                            ' Lines are joined with vbCr, with none after the last line.
-                            If j < numberoflines Then RichTextBox1.Text = RichTextBox1.Text & vbCr
+                            ' Lines are joined with vbLf, with none after the last line.
+                            If j < numberoflines Then RichTextBox1.Text = RichTextBox1.Text & vbLf
                         Next
                     Case "Spot colour:"
                         LineColours(0) = GetColour(StripField(record))
@@ -360,8 +488,8 @@ Partial Public Class Form1
             ' markers match the file.
             resetflags()
             reader.Close()
-            ' Every control in Panel2 must be a Button, or this cast throws InvalidCastException.
-            For Each bu As Button In Panel2.Controls
+            ' Panel2 also holds NumericUpDown1, so its controls are taken as Controls, not Buttons.
+            For Each bu As Control In Panel2.Controls
                 If bu.Tag = "B51" Then bu.BackColor = LineColours(1)
                 If bu.Tag = "B52" Then bu.BackColor = LineColours(2)
             Next

@@ -12,8 +12,6 @@ Partial Public Class Form1
 
     Private Sub SaveData_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem1.Click
         ' Save the data for the current tiling
-        Dim I As Integer, j As Integer, k As Integer
-        Dim Poly As Polygon
         ' Use default settings to save Save dialog form
         SaveFileDialog1.AddExtension = True
         SaveFileDialog1.FileName = filename
@@ -29,9 +27,15 @@ Partial Public Class Form1
         Else
             Exit Sub
         End If
+        Save_File(SaveFileDialog1.FileName)
+    End Sub
 
+    Friend Sub Save_File(ByVal path As String)
+        ' Writes the tiling to the data file "path", for Save data as... and Save data to...
+        Dim I As Integer, j As Integer, k As Integer
+        Dim Poly As Polygon
         ' Create a new file
-        Dim Fp As New System.IO.FileStream(SaveFileDialog1.FileName, IO.FileMode.Create, IO.FileAccess.Write)
+        Dim Fp As New System.IO.FileStream(path, IO.FileMode.Create, IO.FileAccess.Write)
         Dim Sw As New System.IO.StreamWriter(Fp)
         Try
             ' Write to the file
@@ -141,6 +145,7 @@ Partial Public Class Form1
             PolygonList.RemoveAt(PolygonList.Count - 1)
             ' reset these flags to allow curser flag to be on screen
             resetflags()
+            modify(True)
             RedrawBitmap()
         End If
         ' This also runs when the list was already empty.
@@ -175,33 +180,38 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub SaveDataTo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
+        Dialog1.TextBox1.Text = Path.ChangeExtension(filename, ".txt")
         Dialog1.Show()
     End Sub
     Private Sub Rotate30ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Rotate30ToolStripMenuItem.Click
         ' rotates tiling by 30 degrees clockwise
         ListOfPoints.rotate(30)
+        modify(True)
         RedrawBitmap()
     End Sub
     Private Sub Rotate45ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Rotate45ToolStripMenuItem.Click
         ' rotates tiling by 36 degrees clockwise
         ListOfPoints.rotate(36)
+        modify(True)
         RedrawBitmap()
     End Sub
     Private Sub Rotate45ToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Rotate45ToolStripMenuItem1.Click
         ' rotates tiling by 45 degrees clockwise
         ListOfPoints.rotate(45)
+        modify(True)
         RedrawBitmap()
     End Sub
-    Private Sub Rotate180ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Rotate180ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Rotate180ToolStripMenuItem.Click
         ' rotates tiling by 180 degrees clockwise
         ListOfPoints.rotate(180)
+        modify(True)
         RedrawBitmap()
     End Sub
     Private Sub RestoreDefaultToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RestoreDefaultToolStripMenuItem.Click
         ' restores default colours
         RestoreDefaultColours()
     End Sub
-    Private Sub InflateToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub InflateToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles InflateToolStripMenuItem.Click
         ' Inflates the Penrose kites and darts
         Dim Poly As Polygon
         Dim k As Integer
@@ -217,6 +227,7 @@ Partial Public Class Form1
         ' 1/GR is about 1.618, the factor by which Penrose sub-tiles are smaller than the tile
         ' they replace.
         ListOfPoints.Scale(1 / GR)
+        modify(True)
         RedrawBitmap()
     End Sub
     Private Sub InflateKite(ByVal p As Polygon)
@@ -309,7 +320,12 @@ Partial Public Class Form1
         PolygonList.Add(Poly)
     End Sub
 
-    Private Sub NumericUpDown1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Function Rad(ByVal degrees As Double) As Double
+        ' converts degrees to radians
+        Return degrees * Math.PI / 180
+    End Function
+
+    Private Sub NumericUpDown1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown1.ValueChanged
         ' Shape slot 7 is rebuilt as "Custom" on every change of the value.
         ConstructShape(7, "Custom", CInt(NumericUpDown1.Value))
     End Sub
