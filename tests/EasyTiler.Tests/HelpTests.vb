@@ -1,0 +1,20 @@
+Imports System.IO
+
+Public Class HelpTests
+    <Fact>
+    Public Sub HelpHandsTheViewerTheHelpFile()
+        Dim viewer As String = Path.Combine(Path.GetTempPath(), "EasyTilerViewer.sh")
+        Dim seen As String = viewer & ".txt"
+        File.WriteAllText(viewer, "#!/bin/sh" & vbLf & "printf '%s' ""$1"" > """ & seen & """" & vbLf)
+        Process.Start("chmod", "+x " & viewer).WaitForExit()
+        File.Delete(seen)
+        Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", viewer)
+        Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
+        Main().HelpToolStripMenuItem.PerformClick()
+        For i = 1 To 50
+            If File.Exists(seen) Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.True(File.Exists(File.ReadAllText(seen)), File.ReadAllText(seen))
+    End Sub
+End Class
