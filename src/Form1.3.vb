@@ -160,6 +160,7 @@ Partial Public Class Form1
         If Ans = MsgBoxResult.Ok Then
             ListOfPoints.maxpoint = 0
             PolygonList.Clear()
+            resetflags()
             RedrawBitmap()
             modify(False)
         End If

@@ -81,14 +81,11 @@ Public Class FileTests
     <Fact>
     Public Sub SaveImageWritesThePictureOfTheTiling()
         Dim f As Form1 = Fresh(2)
-        Dim file As String = Path.Combine(Folder, "empty.png")
-        IO.File.Delete(file)
+        Dim file As String = Nothing
         Dim saveAs As Action(Of Form) = Sub(d)
                                             Inner(f.SaveFileDialog1, GetType(FileDialog), "fileNameComboBox").Text = file
                                             CType(Inner(f.SaveFileDialog1, GetType(FileDialog), "openSaveButton"), Button).PerformClick()
                                         End Sub
-        Assert.NotNull(Message(Sub() Answer(Sub() f.ToolStripMenuItem2.PerformClick(), "DialogForm", saveAs)))
-        Assert.False(IO.File.Exists(file))
         Click(300, 300)
         Click(360, 300)
         Field("ScaleFactor").SetValue(f, 0.5)
@@ -98,5 +95,12 @@ Public Class FileTests
         Using image As Image = Image.FromFile(file)
             Assert.Equal(New Size(110, 60), image.Size)
         End Using
+        ' an empty tiling, after Delete all tiles, gives a message and no file
+        Answer(Sub() f.Delete2.PerformClick(), "MessageBoxForm", Sub(d) d.AcceptButton.PerformClick())
+        Assert.Equal(0, f.PolygonList.Count)
+        file = Path.Combine(Folder, "empty.png")
+        IO.File.Delete(file)
+        Assert.NotNull(Message(Sub() Answer(Sub() f.ToolStripMenuItem2.PerformClick(), "DialogForm", saveAs)))
+        Assert.False(IO.File.Exists(file))
     End Sub
 End Class
