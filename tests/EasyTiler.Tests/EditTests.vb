@@ -18,24 +18,16 @@ Public Class EditTests
     End Sub
 
     <Fact>
-    Public Sub InflatingAKiteGivesTwoKitesAndADart()
-        Dim f As Form1 = Fresh(13)
-        Click(300, 300)
-        f.InflateToolStripMenuItem.PerformClick()
-        Assert.Equal(3, f.PolygonList.Count)
-        Assert.Equal(2, f.PolygonList.Cast(Of Polygon).Count(Function(p) p.TYPE.StartsWith("Penrose Kite")))
-        Assert.Equal(8, f.PolygonList.Cast(Of Polygon).SelectMany(Function(p) p.POINTS).Select(Function(e) e.Point).Distinct().Count())
-        AssertPenroseEdges(f)
-    End Sub
-
-    <Fact>
-    Public Sub InflatingADartGivesAKiteAndADart()
-        Dim f As Form1 = Fresh(14)
-        Click(300, 300)
-        f.InflateToolStripMenuItem.PerformClick()
-        Assert.Equal({"Penrose Dart", "Penrose Kite"}, f.PolygonList.Cast(Of Polygon).Select(Function(p) p.TYPE).OrderBy(Function(t) t))
-        Assert.Equal(6, f.PolygonList.Cast(Of Polygon).SelectMany(Function(p) p.POINTS).Select(Function(e) e.Point).Distinct().Count())
-        AssertPenroseEdges(f)
+    Public Sub InflatingAKiteOrADartGivesSmallerKitesAndDarts()
+        ' a kite gives two kites and a dart on 8 points, a dart a kite and a dart on 6
+        For Each c In {(13, "Penrose Dart Penrose Kite Penrose Kite", 8), (14, "Penrose Dart Penrose Kite", 6)}
+            Dim f As Form1 = Fresh(c.Item1)
+            Click(300, 300)
+            f.InflateToolStripMenuItem.PerformClick()
+            Assert.Equal(c.Item2, String.Join(" ", f.PolygonList.Cast(Of Polygon).Select(Function(p) p.TYPE).OrderBy(Function(t) t)))
+            Assert.Equal(c.Item3, f.PolygonList.Cast(Of Polygon).SelectMany(Function(p) p.POINTS).Select(Function(e) e.Point).Distinct().Count())
+            AssertPenroseEdges(f)
+        Next
     End Sub
 
     <Fact>
