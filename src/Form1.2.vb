@@ -212,7 +212,6 @@ Partial Public Class Form1
         'Enters a tile (LEFT) or recolours one (RIGHT); with the selection brush, starts a drag
         Dim p As Polygon = Nothing
         Drag1 = e.Location
-        Drag2 = e.Location
         If Shape = 0 Then
             DragRectangle = (Control.ModifierKeys And Keys.Shift) = Keys.Shift
         ElseIf e.Button = MouseButtons.Left Then
