@@ -263,7 +263,8 @@ Public Class Polygon
             p(i) = listofpoints.GetPoint(POINTS(i).Point)
         Next
         ' The fill is drawn first so the arcs and outline stay on top.
-        g.FillPolygon(New SolidBrush(Me.FILLCOLOUR), p)
+        Dim fill As New SolidBrush(Me.FILLCOLOUR)
+        g.FillPolygon(fill, p)
         For i = 0 To NPOINTS - 1
             ' Adding NPOINTS before Mod keeps the previous index non-negative at i=0.
             n1 = (i + NPOINTS - 1) Mod NPOINTS : n2 = (i + 1) Mod NPOINTS
@@ -295,12 +296,14 @@ Public Class Polygon
             ' End Draw Arcs
         Next
         g.DrawPolygon(Pens.Black, p)
+        pen.Dispose() : brush.Dispose() : fill.Dispose()
     End Sub
     Public Function equalls(ByVal q As Polygon) As Boolean
         Dim i As Integer
+        If Me.NPOINTS <> q.NPOINTS Then Return False
         For i = 0 To NPOINTS - 1
-            ' q must hold at least NPOINTS entries. The match is index by index from the same
-            ' start, so a rotated order counts as different.
+            ' The match is index by index from the same start, so a rotated order counts as
+            ' different.
             If Me.POINTS(i).Point <> q.POINTS(i).Point Then Return False
         Next
         Return True

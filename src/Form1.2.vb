@@ -26,7 +26,7 @@ Partial Public Class Form1
                 ppt = ListOfPoints.GetPoint(i)
                 ' The markers are drawn under the transform, so their 12-unit size scales with
                 ' ScaleFactor.
-                myBitmapGraphics.fillellipse(New SolidBrush(Color.Yellow), ppt.X - 6, ppt.Y - 6, 12, 12)
+                myBitmapGraphics.fillellipse(Brushes.Yellow, ppt.X - 6, ppt.Y - 6, 12, 12)
                 myBitmapGraphics.drawellipse(Pens.Black, ppt.X - 6, ppt.Y - 6, 12, 12)
             End If
 
@@ -486,9 +486,9 @@ Partial Public Class Form1
             ' Flags are rebuilt from the loaded polygons before redrawing, so the selection
             ' markers match the file.
             resetflags()
-            reader.Close()
             ' Panel2 also holds NumericUpDown1, so its controls are taken as Controls, not Buttons.
             For Each bu As Control In Panel2.Controls
+                If bu.Tag = "B50" Then bu.BackColor = LineColours(0)
                 If bu.Tag = "B51" Then bu.BackColor = LineColours(1)
                 If bu.Tag = "B52" Then bu.BackColor = LineColours(2)
             Next
@@ -500,6 +500,9 @@ Partial Public Class Form1
 
         Catch ex As System.IO.IOException
             MsgBox(ex.Message)
+        Finally
+            ' Also reached by the Exit Subs above, so the file is never left open.
+            reader.Close()
         End Try
     End Sub
 

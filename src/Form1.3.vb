@@ -34,10 +34,10 @@ Partial Public Class Form1
         ' Writes the tiling to the data file "path", for Save data as... and Save data to...
         Dim I As Integer, j As Integer, k As Integer
         Dim Poly As Polygon
-        ' Create a new file
-        Dim Fp As New System.IO.FileStream(path, IO.FileMode.Create, IO.FileAccess.Write)
-        Dim Sw As New System.IO.StreamWriter(Fp)
         Try
+            ' Create a new file
+            Dim Fp As New System.IO.FileStream(path, IO.FileMode.Create, IO.FileAccess.Write)
+            Dim Sw As New System.IO.StreamWriter(Fp)
             ' Write to the file
             Sw.WriteLine("Easy Tiler data file: Version 1.00")
             ' Str always writes a period as the decimal separator and puts a space before
@@ -128,6 +128,7 @@ Partial Public Class Form1
             gDest.DrawImage(myBitmap, destRect, srcRect, GraphicsUnit.Pixel)
             ' save in PNG format, the only one that supports transparency
             destImage.Save(SaveFileDialog1.FileName, System.Drawing.Imaging.ImageFormat.Png)
+            gDest.Dispose() : destImage.Dispose()
         Catch excep As Exception
             MsgBox(excep.Message)
         End Try
@@ -167,7 +168,7 @@ Partial Public Class Form1
     End Sub
     Private Sub HelpToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles HelpToolStripMenuItem.Click
         ' bring up HELP screen
-        Help.ShowHelp(Me, Environment.CurrentDirectory.ToString & "/" & "Easy Tiler Help.chm")
+        Help.ShowHelp(Me, Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Easy Tiler Help.chm"))
     End Sub
     Private Sub Rotate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Rotate.Click
         ' Rotates polygon by changing parity of its points

@@ -76,6 +76,11 @@ Public Class FileTests
         d.OK_Button.PerformClick()
         Assert.False(d.Visible)
         Assert.Equal(IO.File.ReadAllText(file), IO.File.ReadAllText(Path.Combine(Folder, "to.txt")))
+        ' a folder that is not there gives its message, and the program goes on
+        f.ToolStripMenuItem1.PerformClick()
+        d = Easy_Tiler.My.MyProject.Forms.Dialog1
+        d.TextBox1.Text = Path.Combine(Folder, "missing", "to.txt")
+        Assert.NotNull(Message(Sub() d.OK_Button.PerformClick()))
     End Sub
 
     <Fact>

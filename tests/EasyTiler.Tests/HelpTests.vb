@@ -9,7 +9,8 @@ Public Class HelpTests
         Process.Start("chmod", "+x " & viewer).WaitForExit()
         File.Delete(seen)
         Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", viewer)
-        Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
+        ' as a save dialog can leave it, in a folder that is not the program's
+        Environment.CurrentDirectory = Path.GetTempPath()
         Main().HelpToolStripMenuItem.PerformClick()
         For i = 1 To 50
             If File.Exists(seen) Then Exit For

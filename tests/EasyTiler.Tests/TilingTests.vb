@@ -14,6 +14,11 @@ Public Class TilingTests
         Click(right + 10, 300)
         Assert.Equal(2, f.PolygonList.Count)
         Assert.Equal(6, f.ListOfPoints.maxpoint)
+        ' a tile on only three of a square's points is not the square
+        Dim square As Polygon = f.PolygonList(0)
+        Dim three As New Polygon With {.NPOINTS = 3, .POINTS = square.POINTS.Take(3).ToArray()}
+        Assert.False(three.equalls(square))
+        Assert.False(square.equalls(three))
     End Sub
 
     <Fact>
