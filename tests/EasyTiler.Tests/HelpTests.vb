@@ -9,13 +9,19 @@ Public Class HelpTests
         Process.Start("chmod", "+x " & viewer).WaitForExit()
         File.Delete(seen)
         Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", viewer)
-        ' as a save dialog can leave it, in a folder that is not the program's
+        ' as a save dialog can leave it, in a folder that is not the program's; a viewer that
+        ' could not start would show a message
+        Dim before As String = Environment.CurrentDirectory
         Environment.CurrentDirectory = Path.GetTempPath()
-        Main().HelpToolStripMenuItem.PerformClick()
-        For i = 1 To 50
-            If File.Exists(seen) Then Exit For
-            Threading.Thread.Sleep(100)
-        Next
-        Assert.True(File.Exists(File.ReadAllText(seen)), File.ReadAllText(seen))
+        Try
+            Assert.Null(Message(Sub() Main().HelpToolStripMenuItem.PerformClick()))
+            For i = 1 To 50
+                If File.Exists(seen) Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+            Assert.True(File.Exists(File.ReadAllText(seen)), File.ReadAllText(seen))
+        Finally
+            Environment.CurrentDirectory = before
+        End Try
     End Sub
 End Class
