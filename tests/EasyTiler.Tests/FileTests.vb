@@ -96,6 +96,8 @@ Public Class FileTests
         Field("ScaleFactor").SetValue(f, 0.5)
         file = Path.Combine(Folder, "squares.png")
         IO.File.Delete(file)
+        ' the dialog opens on the tests' own folder, not on whatever the temp folder holds
+        f.SaveFileDialog1.InitialDirectory = Folder
         Answer(Sub() f.ToolStripMenuItem2.PerformClick(), "DialogForm", saveAs)
         Using image As Image = Image.FromFile(file)
             Assert.Equal(New Size(110, 60), image.Size)
