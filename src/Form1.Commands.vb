@@ -133,12 +133,12 @@ Partial Public Class Form1
             MsgBox(excep.Message)
         End Try
     End Sub
-    Private Sub Exit_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+    Private Sub Exit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
         ' exits the application
         End
     End Sub
 
-    Private Sub Button12_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Delete1.Click
+    Private Sub Delete1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Delete1.Click
         ' delete last polygon
         If PolygonList.Count > 0 Then
             ' Points that only this polygon used stay in ListOfPoints; only deleting the whole
@@ -154,7 +154,7 @@ Partial Public Class Form1
             modify(False)
         End If
     End Sub
-    Private Sub Button13_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Delete2.Click
+    Private Sub Delete2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Delete2.Click
         ' Just delete all the displayed polygons
         Dim Ans As Integer
         Ans = MsgBox("Are you sure you want to delete this tiling?", MsgBoxStyle.OkCancel, "Warning")

@@ -276,7 +276,7 @@ Partial Public Class Form1
         RedrawBitmap()
     End Sub
 
-    Private Sub ColourArrow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Arrow52.Click, Arrow51.Click, Arrow50.Click, Arrow9.Click, Arrow7.Click, Arrow8.Click, Arrow3.Click, Arrow4.Click, Arrow5.Click, Arrow6.Click, Arrow17.Click, Arrow18.Click, Arrow16.Click, Arrow15.Click, Arrow14.Click, Arrow13.Click, Arrow11.Click, Arrow12.Click, Arrow10.Click, Arrow2.Click, Arrow1.Click
+    Private Sub Arrow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Arrow52.Click, Arrow51.Click, Arrow50.Click, Arrow9.Click, Arrow7.Click, Arrow8.Click, Arrow3.Click, Arrow4.Click, Arrow5.Click, Arrow6.Click, Arrow17.Click, Arrow18.Click, Arrow16.Click, Arrow15.Click, Arrow14.Click, Arrow13.Click, Arrow11.Click, Arrow12.Click, Arrow10.Click, Arrow2.Click, Arrow1.Click
         'Changes the fill-colour or line-colour of shape "Shape" and updates the colour boxes 
         Dim tagNumber As String
         If ColorDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
@@ -306,7 +306,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub ColourArrow_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ColourArrow.Click
+    Private Sub ColourArrow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ColourArrow.Click
 
         If ColorDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Colour = ColorDialog1.Color
