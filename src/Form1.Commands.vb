@@ -191,13 +191,13 @@ Partial Public Class Form1
         modify(True)
         RedrawBitmap()
     End Sub
-    Private Sub Rotate45ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Rotate45ToolStripMenuItem.Click
+    Private Sub Rotate36ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Rotate36ToolStripMenuItem.Click
         ' rotates tiling by 36 degrees clockwise
         ListOfPoints.rotate(36)
         modify(True)
         RedrawBitmap()
     End Sub
-    Private Sub Rotate45ToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Rotate45ToolStripMenuItem1.Click
+    Private Sub Rotate45ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Rotate45ToolStripMenuItem.Click
         ' rotates tiling by 45 degrees clockwise
         ListOfPoints.rotate(45)
         modify(True)

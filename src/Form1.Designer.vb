@@ -23,8 +23,8 @@ Partial Class Form1
         Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem3 = New System.Windows.Forms.ToolStripMenuItem()
         Me.Rotate30ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Rotate36ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.Rotate45ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.Rotate45ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.Rotate180ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.InflateToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem4 = New System.Windows.Forms.ToolStripMenuItem()
@@ -209,7 +209,7 @@ Partial Class Form1
         '
         'ToolStripMenuItem3
         '
-        Me.ToolStripMenuItem3.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Rotate30ToolStripMenuItem, Me.Rotate45ToolStripMenuItem, Me.Rotate45ToolStripMenuItem1, Me.Rotate180ToolStripMenuItem, Me.InflateToolStripMenuItem})
+        Me.ToolStripMenuItem3.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Rotate30ToolStripMenuItem, Me.Rotate36ToolStripMenuItem, Me.Rotate45ToolStripMenuItem, Me.Rotate180ToolStripMenuItem, Me.InflateToolStripMenuItem})
         Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
         Me.ToolStripMenuItem3.Size = New System.Drawing.Size(37, 20)
         Me.ToolStripMenuItem3.Text = "Edit"
@@ -220,17 +220,17 @@ Partial Class Form1
         Me.Rotate30ToolStripMenuItem.Size = New System.Drawing.Size(144, 22)
         Me.Rotate30ToolStripMenuItem.Text = "Rotate 30°"
         '
+        'Rotate36ToolStripMenuItem
+        '
+        Me.Rotate36ToolStripMenuItem.Name = "Rotate36ToolStripMenuItem"
+        Me.Rotate36ToolStripMenuItem.Size = New System.Drawing.Size(144, 22)
+        Me.Rotate36ToolStripMenuItem.Text = "Rotate 36°"
+        '
         'Rotate45ToolStripMenuItem
         '
         Me.Rotate45ToolStripMenuItem.Name = "Rotate45ToolStripMenuItem"
         Me.Rotate45ToolStripMenuItem.Size = New System.Drawing.Size(144, 22)
-        Me.Rotate45ToolStripMenuItem.Text = "Rotate 36°"
-        '
-        'Rotate45ToolStripMenuItem1
-        '
-        Me.Rotate45ToolStripMenuItem1.Name = "Rotate45ToolStripMenuItem1"
-        Me.Rotate45ToolStripMenuItem1.Size = New System.Drawing.Size(144, 22)
-        Me.Rotate45ToolStripMenuItem1.Text = "Rotate 45°"
+        Me.Rotate45ToolStripMenuItem.Text = "Rotate 45°"
         '
         'Rotate180ToolStripMenuItem
         '

@@ -49,8 +49,8 @@ Partial Class Form1
     Friend WithEvents OpenFileDialog2 As System.Windows.Forms.OpenFileDialog
     Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Rotate30ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Rotate36ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Rotate45ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents Rotate45ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents RestoreDefaultToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 End Class
