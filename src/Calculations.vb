@@ -42,8 +42,8 @@ Public Class PointsList
         Dim sin, cos As Double
         Dim tempcoord As PointF
         Dim selected As Boolean = False
-        sin = Math.Sin(3.141592653589793 * a / 180)
-        cos = Math.Cos(3.141592653589793 * a / 180)
+        sin = Math.Sin(Math.PI * a / 180)
+        cos = Math.Cos(Math.PI * a / 180)
         Dim i As Integer
         For i = 0 To pointslistflag.Length - 1
             If pointsselectedflag(i) Then selected = True
@@ -194,17 +194,16 @@ Public Class PointsList
             p2.X = 2 * p1.X - p2.X
         End If
         r = Math.Atan((p2.Y - p1.Y) / (p2.X - p1.X))
-        If mirrored Then r = 3.141592653589793 - r
+        If mirrored Then r = Math.PI - r
         Restore(r)
         Return r
     End Function
     Shared Sub Restore(ByRef angle As Double)
         ' To restore angles to the interval [-pI,pI];
         '!! Do it once!! (Math.abs(angle)<=3*pI ? )   
-        Dim pI As Double = 3.141592653589793
         ' This corrects by one turn only, so an input beyond 3pi stays out of range.
-        If angle > pI Then angle = angle - 2 * pI
-        If angle < -pI Then angle = angle + 2 * pI
+        If angle > Math.PI Then angle = angle - 2 * Math.PI
+        If angle < -Math.PI Then angle = angle + 2 * Math.PI
     End Sub
     Function threepointalgorithm(ByVal p1 As PointF, ByVal p2 As PointF, ByVal p3 As PointF) As String
         Dim x21, y21, x31, y31, k As Double
@@ -268,8 +267,8 @@ Public Class Polygon
         For i = 0 To NPOINTS - 1
             ' Adding NPOINTS before Mod keeps the previous index non-negative at i=0.
             n1 = (i + NPOINTS - 1) Mod NPOINTS : n2 = (i + 1) Mod NPOINTS
-            Angle1 = 180 * PointsList.arctan(p(i), p(n1)) / 3.141592653589793
-            Angle2 = 180 * PointsList.arctan(p(i), p(n2)) / 3.141592653589793
+            Angle1 = 180 * PointsList.arctan(p(i), p(n1)) / Math.PI
+            Angle2 = 180 * PointsList.arctan(p(i), p(n2)) / Math.PI
             Dim r As Integer = POINTS(i).Radius
             If Form1.CheckBox50.Checked And r > 99 Then
                 ' A radius of 100 or more also draws the pie marker; r Mod 100 is then the arc
