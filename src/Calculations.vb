@@ -214,8 +214,8 @@ Public Class PointsList
         ' This is the sign of the 2D cross product. For p1=(0,0), p2=(1,0), p3=(0,1), k=1 gives
         ' "Anticlockwise".
         k = x21 * y31 - y21 * x31
-        If True = (k < 0) Then Return "Clockwise"
-        If True = (k > 0) Then Return "Anticlockwise"
+        If k < 0 Then Return "Clockwise"
+        If k > 0 Then Return "Anticlockwise"
         Return "straight"
     End Function
     Private Sub swap(ByRef p1, ByRef p2)

@@ -3,9 +3,6 @@ Option Explicit On
 
 Imports System.IO
 
-Imports Easy_Tiler.Module1
-Imports Easy_Tiler.Dialog1
-
 Partial Public Class Form1
 
     Inherits System.Windows.Forms.Form
@@ -280,9 +277,8 @@ Partial Public Class Form1
         iC = p.POINTS((p.APEX + 2) Mod 4).Point
         iD = p.POINTS((p.APEX + 3) Mod 4).Point
         Apex = ListOfPoints.GetPoint(iA)
-        Dim iTip As Integer = iC
         TipNext = ListOfPoints.GetPoint(iB)
-        Tip = ListOfPoints.GetPoint(iTip)
+        Tip = ListOfPoints.GetPoint(iC)
         TopPrev = ListOfPoints.GetPoint(iD)
         ' centres lie beyond the tip along the lines from the neighbouring tips
         Centre1.X = TopPrev.X + (Tip.X - TopPrev.X) / GR
@@ -295,14 +291,14 @@ Partial Public Class Form1
         Centre3.X = TopPrev.X + c * (Tip.X - TopPrev.X) - s * (Tip.Y - TopPrev.Y)
         Centre3.Y = TopPrev.Y + s * (Tip.X - TopPrev.X) + c * (Tip.Y - TopPrev.Y)
         Dim ICentre3 As Integer = ListOfPoints.add(Centre3, "Search")
-        AddPoly(13, iA, ICentre1, iTip, ICentre2) ' add a kite
-        AddPoly(14, iD, ICentre3, ICentre2, iTip) ' add a dart
+        AddPoly(13, iA, ICentre1, iC, ICentre2) ' add a kite
+        AddPoly(14, iD, ICentre3, ICentre2, iC) ' add a dart
         PolygonList.Remove(p)
     End Sub
     Private Sub AddPoly(ByVal Shape, ByVal a, ByVal b, ByVal c, ByVal d)
         ' adds a polygon from 4 given points to the data
         Dim Poly As Polygon : Poly = New Polygon
-        Dim temp As Element : ReDim Poly.POINTS(3)
+        ReDim Poly.POINTS(3)
         Dim j As Integer
         Poly.TYPE = Polyshap(Shape).Type : Poly.APEX = 0 : Poly.NPOINTS = 4
         ' Colours has 19 entries (0 to 18), so Shape must lie in that range. Polyshap(Shape) must
