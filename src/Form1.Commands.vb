@@ -230,7 +230,7 @@ Partial Public Class Form1
         RedrawBitmap()
     End Sub
     Private Sub InflateKite(ByVal p As Polygon)
-        Dim Apex, Centre1, Centre2, Centre3, TipNext1, TipPrev1, Width, TopNext As PointF
+        Dim Apex, Centre1, Centre2, Centre3, TipNext, TipPrev, DartTip, OppositeTip As PointF
         Dim c As Double = Math.Cos(Rad(-72))
         Dim s As Double = Math.Sin(Rad(-72))
         Dim iA, iB, iC, iD As Integer
@@ -241,34 +241,34 @@ Partial Public Class Form1
         iC = p.POINTS((p.APEX + 2) Mod 4).Point
         iD = p.POINTS((p.APEX + 3) Mod 4).Point
         Apex = ListOfPoints.GetPoint(iA)
-        TipNext1 = ListOfPoints.GetPoint(iB)
-        TopNext = ListOfPoints.GetPoint(iC)
-        TipPrev1 = ListOfPoints.GetPoint(iD)
+        TipNext = ListOfPoints.GetPoint(iB)
+        OppositeTip = ListOfPoints.GetPoint(iC)
+        TipPrev = ListOfPoints.GetPoint(iD)
         ' centre is golden ratio along line from Apex to opposite tip
-        Centre1.X = Apex.X + GR * (TopNext.X - Apex.X)
-        Centre1.Y = Apex.Y + GR * (TopNext.Y - Apex.Y)
+        Centre1.X = Apex.X + GR * (OppositeTip.X - Apex.X)
+        Centre1.Y = Apex.Y + GR * (OppositeTip.Y - Apex.Y)
         Dim ICentre1 As Integer = ListOfPoints.add(Centre1, "Search")
-        ' Centre2, near TipNext1, is golden ratio along line from TipNext1 to Apex
-        Centre2.X = TipNext1.X + GR * (Apex.X - TipNext1.X)
-        Centre2.Y = TipNext1.Y + GR * (Apex.Y - TipNext1.Y)
+        ' Centre2, near TipNext, is golden ratio along line from TipNext to Apex
+        Centre2.X = TipNext.X + GR * (Apex.X - TipNext.X)
+        Centre2.Y = TipNext.Y + GR * (Apex.Y - TipNext.Y)
         Dim ICentre2 As Integer = ListOfPoints.add(Centre2, "Search")
-        ' Centre3, near TipPrev1, is golden ratio along line from TipPrev1 to Apex
-        Centre3.X = TipPrev1.X + GR * (Apex.X - TipPrev1.X)
-        Centre3.Y = TipPrev1.Y + GR * (Apex.Y - TipPrev1.Y)
+        ' Centre3, near TipPrev, is golden ratio along line from TipPrev to Apex
+        Centre3.X = TipPrev.X + GR * (Apex.X - TipPrev.X)
+        Centre3.Y = TipPrev.Y + GR * (Apex.Y - TipPrev.Y)
         Dim ICentre3 As Integer = ListOfPoints.add(Centre3, "Search")
         ' rotate centre by 72 degrees
-        Width.X = Apex.X + c * (Centre1.X - Apex.X) - s * (Centre1.Y - Apex.Y)
-        Width.Y = Apex.Y + s * (Centre1.X - Apex.X) + c * (Centre1.Y - Apex.Y)
-        Dim IWidth As Integer = ListOfPoints.add(Width, "Search")
+        DartTip.X = Apex.X + c * (Centre1.X - Apex.X) - s * (Centre1.Y - Apex.Y)
+        DartTip.Y = Apex.Y + s * (Centre1.X - Apex.X) + c * (Centre1.Y - Apex.Y)
+        Dim IDartTip As Integer = ListOfPoints.add(DartTip, "Search")
         ' AddPoly makes its first point the apex, so the argument order decides which vertex a
         ' later inflation treats as the apex.
         AddPoly(13, iD, ICentre3, ICentre1, iC) ' add a kite
         AddPoly(13, iB, iC, ICentre1, ICentre2) ' add a kite
-        AddPoly(14, iA, IWidth, ICentre2, ICentre1) ' add a dart
+        AddPoly(14, iA, IDartTip, ICentre2, ICentre1) ' add a dart
         PolygonList.Remove(p)
     End Sub
     Private Sub InflateDart(ByVal p As Polygon)
-        Dim Apex, Centre1, Centre2, Centre3, Tip, TipNext, TopPrev As PointF
+        Dim Apex, Centre1, Centre2, Centre3, Tip, TipNext, TipPrev As PointF
         Dim c As Double = Math.Cos(Rad(-72))
         Dim s As Double = Math.Sin(Rad(-72))
         Dim iA, iB, iC, iD As Integer
@@ -279,17 +279,17 @@ Partial Public Class Form1
         Apex = ListOfPoints.GetPoint(iA)
         TipNext = ListOfPoints.GetPoint(iB)
         Tip = ListOfPoints.GetPoint(iC)
-        TopPrev = ListOfPoints.GetPoint(iD)
+        TipPrev = ListOfPoints.GetPoint(iD)
         ' centres lie beyond the tip along the lines from the neighbouring tips
-        Centre1.X = TopPrev.X + (Tip.X - TopPrev.X) / GR
-        Centre1.Y = TopPrev.Y + (Tip.Y - TopPrev.Y) / GR
+        Centre1.X = TipPrev.X + (Tip.X - TipPrev.X) / GR
+        Centre1.Y = TipPrev.Y + (Tip.Y - TipPrev.Y) / GR
         Dim ICentre1 As Integer = ListOfPoints.add(Centre1, "Search")
         Centre2.X = TipNext.X + (Tip.X - TipNext.X) / GR
         Centre2.Y = TipNext.Y + (Tip.Y - TipNext.Y) / GR
         Dim ICentre2 As Integer = ListOfPoints.add(Centre2, "Search")
         ' rotate centre by 72 degrees
-        Centre3.X = TopPrev.X + c * (Tip.X - TopPrev.X) - s * (Tip.Y - TopPrev.Y)
-        Centre3.Y = TopPrev.Y + s * (Tip.X - TopPrev.X) + c * (Tip.Y - TopPrev.Y)
+        Centre3.X = TipPrev.X + c * (Tip.X - TipPrev.X) - s * (Tip.Y - TipPrev.Y)
+        Centre3.Y = TipPrev.Y + s * (Tip.X - TipPrev.X) + c * (Tip.Y - TipPrev.Y)
         Dim ICentre3 As Integer = ListOfPoints.add(Centre3, "Search")
         AddPoly(13, iA, ICentre1, iC, ICentre2) ' add a kite
         AddPoly(14, iD, ICentre3, ICentre2, iC) ' add a dart
