@@ -102,6 +102,8 @@ Public Class FileTests
         Using image As Image = Image.FromFile(file)
             Assert.Equal(New Size(110, 60), image.Size)
         End Using
+        ' no image may lie in the folder when a save dialog opens: Mono's thumbnail thread and its Save button wait on each other
+        IO.File.Delete(file)
         ' an empty tiling, after Delete all tiles, gives a message and no file
         Answer(Sub() f.Delete2.PerformClick(), "MessageBoxForm", Sub(d) d.AcceptButton.PerformClick())
         Assert.Equal(0, f.PolygonList.Count)

@@ -5,7 +5,7 @@ Public Class HelpTests
     Public Sub HelpHandsTheViewerTheHelpFile()
         Dim viewer As String = Path.Combine(Path.GetTempPath(), "EasyTilerViewer.sh")
         Dim seen As String = viewer & ".txt"
-        File.WriteAllText(viewer, "#!/bin/sh" & vbLf & "printf '%s' ""$1"" > """ & seen & """" & vbLf)
+        File.WriteAllText(viewer, "#!/bin/sh" & vbLf & "printf '%s' ""$1"" > """ & seen & ".part"" && mv """ & seen & ".part"" """ & seen & """" & vbLf)
         Process.Start("chmod", "+x " & viewer).WaitForExit()
         File.Delete(seen)
         Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", viewer)
